@@ -1,0 +1,63 @@
+Imports System.Collections.Generic
+Imports System.Reflection
+
+''' <summary>Drives the program's windows as a user would.</summary>
+Public Module Ui
+
+    ''' <summary>The main window, shown as the splash's Continue shows it.</summary>
+    Public Function MainWindow() As ALSARIX.frmConvertion
+        Dim f = ALSARIX.My.MyProject.Forms.frmConvertion
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>The source box and the target box, the two text boxes the window adds to itself.</summary>
+    Public Function Boxes(f As Form) As TextBox()
+        Return f.Controls.OfType(Of TextBox)().ToArray()
+    End Function
+
+    ''' <summary>Pumps the window messages until the condition holds or the seconds run out.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), seconds As Double) As Boolean
+        Dim until = Date.Now.AddSeconds(seconds)
+        Do Until condition()
+            If Date.Now > until Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Answers each message box the program shows, in turn with the given button texts (then OK or
+    ''' the first button), and keeps the text of each.
+    ''' </summary>
+    Public Class Dialogs
+        Implements IDisposable
+        Public ReadOnly Messages As New List(Of String)
+        Private ReadOnly answers As Queue(Of String)
+        Private ReadOnly seen As New HashSet(Of Form)
+        Private WithEvents ticker As New Timer With {.Interval = 100}
+
+        Public Sub New(ParamArray answers As String())
+            Me.answers = New Queue(Of String)(answers)
+            ticker.Start()
+        End Sub
+
+        Private Sub Answer(sender As Object, e As EventArgs) Handles ticker.Tick
+            For Each box In Application.OpenForms.Cast(Of Form)().ToArray()
+                If box.GetType().Name <> "MessageBoxForm" OrElse Not box.Visible OrElse seen.Contains(box) Then Continue For
+                seen.Add(box)
+                Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                Dim wanted = If(answers.Count > 0, answers.Dequeue(), "OK")
+                Dim buttons = box.Controls.OfType(Of Button)()
+                Dim button = If(buttons.FirstOrDefault(Function(b) b.Text = wanted), buttons.First())
+                button.PerformClick()
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            ticker.Dispose()
+        End Sub
+    End Class
+End Module
