@@ -8,22 +8,24 @@ Public Module Program
     Private Class Listener
         Implements ITestListener
         Public Passed As Integer, Failed As Integer
+        ' NUnit captures Console while a test runs: write to the real one.
+        Private ReadOnly out As IO.TextWriter = Console.Out
 
         Public Sub TestFinished(result As ITestResult) Implements ITestListener.TestFinished
             If result.HasChildren Then Return
             If result.ResultState.Status = TestStatus.Passed Then
                 Passed += 1
-                Console.WriteLine("PASS " & result.FullName)
+                out.WriteLine("PASS " & result.FullName)
             Else
                 Failed += 1
-                Console.WriteLine("FAIL " & result.FullName & ": " & result.Message & vbLf & result.StackTrace)
+                out.WriteLine("FAIL " & result.FullName & ": " & result.Message & vbLf & result.StackTrace)
             End If
         End Sub
 
         Public Sub TestStarted(test As ITest) Implements ITestListener.TestStarted
         End Sub
         Public Sub TestOutput(output As TestOutput) Implements ITestListener.TestOutput
-            Console.Write(output.Text)
+            out.Write(output.Text)
         End Sub
         Public Sub SendMessage(message As TestMessage) Implements ITestListener.SendMessage
         End Sub

@@ -4,18 +4,36 @@ Imports System.Reflection
 ''' <summary>Drives the program's windows as a user would.</summary>
 Public Module Ui
 
-    ''' <summary>The main window, shown as the splash's Continue shows it.</summary>
+    Private window As ALSARIX.frmConvertion
+
+    ''' <summary>
+    ''' Starts the program as My.Application does, once: the splash screen loads the data, then its
+    ''' Continue button opens the main window.
+    ''' </summary>
     Public Function MainWindow() As ALSARIX.frmConvertion
-        Dim f = ALSARIX.My.MyProject.Forms.frmConvertion
-        f.Show()
-        Application.DoEvents()
-        Return f
+        If window Is Nothing OrElse window.IsDisposed Then
+            Dim splash = ALSARIX.My.MyProject.Forms.splash
+            splash.Show()
+            Assert.That(WaitFor(Function() splash.Panel1.Visible, 30), "the splash never offered Continue")
+            splash.bContinue.PerformClick()
+            window = ALSARIX.My.MyProject.Forms.frmConvertion
+            Application.DoEvents()
+        End If
+        Return window
     End Function
 
     ''' <summary>The source box and the target box, the two text boxes the window adds to itself.</summary>
     Public Function Boxes(f As Form) As TextBox()
         Return f.Controls.OfType(Of TextBox)().ToArray()
     End Function
+
+    ''' <summary>Presses keys on the real keyboard (xdotool, e.g. "ctrl+a"), then lets the window take them.</summary>
+    Public Sub Press(keys As String)
+        Using xdotool = Diagnostics.Process.Start("xdotool", "key " & keys)
+            xdotool.WaitForExit()
+        End Using
+        WaitFor(Function() False, 0.5)
+    End Sub
 
     ''' <summary>Pumps the window messages until the condition holds or the seconds run out.</summary>
     Public Function WaitFor(condition As Func(Of Boolean), seconds As Double) As Boolean

@@ -1,0 +1,17 @@
+''' <summary>Job 10: Gurmukhi to Urdu/Shahmukhi.</summary>
+Public Class ShahmukhiTests
+
+    <Test>
+    Public Sub ConvertsWholeWordsFromTheDataThenLetterByLetter()
+        Dim f = MainWindow()
+        f.cFrom.Text = "Unicode"
+        Boxes(f)(0).Text = "ਪੰਜਾਬ ਦੀ ਬੋਲੀ"
+        Using d As New Dialogs()
+            f.Button2.PerformClick()
+            Assert.That(d.Messages, [Is].EqualTo({"Urdu/ShahMukhi conversion completed"}))
+        End Using
+        ' ਪੰਜਾਬ and ਬੋਲੀ are whole words of data001 (letter by letter ਪੰਜਾਬ would be پنّجاب); ਦੀ is not.
+        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  پنجاب  دی  بولی  "))
+        Assert.That(Boxes(f)(1).RightToLeft, [Is].EqualTo(RightToLeft.Yes))
+    End Sub
+End Class
