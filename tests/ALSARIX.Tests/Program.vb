@@ -12,7 +12,7 @@ Public Module Program
         Private ReadOnly out As IO.TextWriter = Console.Out
 
         Public Sub TestFinished(result As ITestResult) Implements ITestListener.TestFinished
-            If result.HasChildren Then Return
+            If result.Test.IsSuite Then Return
             If result.ResultState.Status = TestStatus.Passed Then
                 Passed += 1
                 out.WriteLine("PASS " & result.FullName)
@@ -34,12 +34,13 @@ Public Module Program
     <STAThread>
     Public Function Main(args As String()) As Integer
         Dim runner As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
-        Dim settings As New Collections.Generic.Dictionary(Of String, Object) From {{"NumberOfTestWorkers", 0}}
+        Dim settings As New Collections.Generic.Dictionary(Of String, Object) From {{"RunOnMainThread", True}}
         runner.Load(GetType(Program).Assembly, settings)
-        Dim filter As TestFilter = TestFilter.Empty
-        If args.Length > 0 Then filter = TestFilter.FromXml("<filter><test re=""1"">" & Security.SecurityElement.Escape(args(0)) & "</test></filter>")
+        ' Exit ends the program's windows: its tests run after all the others.
+        Dim only = If(args.Length > 0, "<test re=""1"">" & Security.SecurityElement.Escape(args(0)) & "</test>", "")
         Dim listener As New Listener()
-        runner.Run(listener, filter)
+        runner.Run(listener, TestFilter.FromXml("<filter><and>" & only & "<not><cat>EndsTheProgram</cat></not></and></filter>"))
+        runner.Run(listener, TestFilter.FromXml("<filter><and>" & only & "<cat>EndsTheProgram</cat></and></filter>"))
         Console.WriteLine(listener.Passed & " passed, " & listener.Failed & " failed")
         Return If(listener.Failed = 0 AndAlso listener.Passed > 0, 0, 1)
     End Function
