@@ -27,4 +27,38 @@ Public Class ConversionTests
             Assert.That(d.Messages, [Is].EqualTo({"Source Font and Target Font Name can't be Same"}))
         End Using
     End Sub
+
+    <Test>
+    Public Sub ShortISignMovesAcrossTheConsonantInBothDirections()
+        Using New Dialogs()
+            Assert.That(Convert("ikqwb", "AnmolLipi", "Unicode"), [Is].EqualTo("ਕਿਤਾਬ"))
+            Assert.That(Convert("ਕਿਤਾਬ", "Unicode", "AnmolLipi"), [Is].EqualTo("ikqwb"))
+            ' before a subjoined ra the sign leads the pair in the legacy font
+            Assert.That(Convert("ikRpw", "AnmolLipi", "Unicode"), [Is].EqualTo("ਕ੍ਰਿਪਾ"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub LegacyFontsConvertToEachOther()
+        Using New Dialogs()
+            Assert.That(Convert("ikqwb pMjwb", "AnmolLipi", "Satluj"), [Is].EqualTo("ÇÕåÅì ê³ÜÅì"))
+            Assert.That(Convert("ikqwb pMjwb", "AnmolLipi", "Asees"), [Is].EqualTo("feskp gzikp"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub UnicodeOutputDropsTheAddakAfterUAndUu()
+        Using New Dialogs()
+            Assert.That(Convert("pu`q sU`q", "AnmolLipi", "Unicode"), [Is].EqualTo("ਪੁਤ ਸੂਤ"))
+            Assert.That(Convert("p`kw", "AnmolLipi", "Unicode"), [Is].EqualTo("ਪੱਕਾ"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub LegacySourceIsCleanedInTheSourceBoxItself()
+        Using New Dialogs()
+            Assert.That(Convert("pMMjwb", "AnmolLipi", "Unicode"), [Is].EqualTo("ਪੰਜਾਬ"))
+        End Using
+        Assert.That(Boxes(MainWindow())(0).Text, [Is].EqualTo("pMjwb"))
+    End Sub
 End Class

@@ -14,4 +14,16 @@ Public Class ShahmukhiTests
         Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  پنجاب  دی  بولی  "))
         Assert.That(Boxes(f)(1).RightToLeft, [Is].EqualTo(RightToLeft.Yes))
     End Sub
+
+    <Test>
+    Public Sub SplitsDigitsAndPunctuationFromWordsAndPlacesVowelLetters()
+        Dim f = MainWindow()
+        f.cFrom.Text = "Unicode"
+        ' ਆ at a word's start, ਇ in its middle and ਆ at its end; a digit and brackets on words
+        Boxes(f)(0).Text = "ਆਇਆ ਘਰ1 (ਦਿਲ)"
+        Using New Dialogs()
+            f.Button2.PerformClick()
+        End Using
+        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  آئِیا  گھر  1      (  دل  )    "))
+    End Sub
 End Class

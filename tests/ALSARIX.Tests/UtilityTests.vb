@@ -73,4 +73,24 @@ Public Class UtilityTests
         End Using
         Assert.That(f.rtf1.Text, Does.StartWith("ਕਿਤਾਬ :- "))
     End Sub
+
+    <Test>
+    Public Sub LookupsRetryShorterFormsThenSayNotAvailable()
+        Dim f = Target("ਘਰੋਂ", "ਘਰੋਂ")
+        f.ThesaurusesToolStripMenuItem.PerformClick()
+        Assert.That(f.rtf1.Text, Does.StartWith("ਘਰ :- " & vbCrLf & "ਘਰ" & vbCrLf & "ਮਕਾਨ"))
+        ' each shorter English form is upper-cased and coded again
+        Target("books", "books")
+        f.EnglishToPunjabiToolStripMenuItem.PerformClick()
+        Assert.That(f.rtf1.Text, [Is].EqualTo("book :- " & vbCrLf & "ਕਿਤਾਬ, ਪੁਸਤਕ" & vbCrLf & "ਨਾਂਵ"))
+        ' the dictionary retries shorter only where the row found has no meaning
+        Target("ਕਿਤਾਬੀ", "ਕਿਤਾਬੀ")
+        f.PunjabiDictionaryToolStripMenuItem.PerformClick()
+        Assert.That(f.rtf1.Text, [Is].EqualTo("ਕਿਤਾਬ :- " & vbCrLf & "ਛਪੇ ਹੋਏ ਪੰਨਿਆਂ ਦੀ ਜਿਲਦ"))
+        Target("ਸੂਰਜ", "ਸੂਰਜ")
+        Using d As New Dialogs()
+            f.PunjabiToEnglishToolStripMenuItem.PerformClick()
+            Assert.That(d.Messages, [Is].EqualTo({"ਇਹ ਸ਼ਬਦ ਉਪਲਬਧ ਨਹੀ ਹੈ।"}))
+        End Using
+    End Sub
 End Class
