@@ -11,10 +11,13 @@ Public Module Ui
     ''' Continue button opens the main window.
     ''' </summary>
     Public Function MainWindow() As ALSARIX.frmConvertion
-        If window Is Nothing OrElse window.IsDisposed Then
+        If window Is Nothing Then
             Dim splash = ALSARIX.My.MyProject.Forms.splash
             splash.Show()
-            Assert.That(WaitFor(Function() splash.Panel1.Visible, 30), "the splash never offered Continue")
+            Using d As New Dialogs()
+                Assert.That(WaitFor(Function() splash.Panel1.Visible, 30), "the splash never offered Continue")
+                Assert.That(d.Messages, [Is].Empty)
+            End Using
             splash.bContinue.PerformClick()
             window = ALSARIX.My.MyProject.Forms.frmConvertion
             Application.DoEvents()
@@ -48,26 +51,31 @@ Public Module Ui
 
     ''' <summary>
     ''' Answers each message box the program shows, in turn with the given button texts (then OK or
-    ''' the first button), and keeps the text of each.
+    ''' the first button), and keeps the text of each. Once made, its timer answers every box that
+    ''' follows with OK, so that no test hangs on a dialog.
     ''' </summary>
     Public Class Dialogs
         Implements IDisposable
         Public ReadOnly Messages As New List(Of String)
         Private ReadOnly answers As Queue(Of String)
-        Private ReadOnly seen As New HashSet(Of Form)
-        Private WithEvents ticker As New Timer With {.Interval = 100}
+        Private Shared current As Dialogs
+        Private Shared ReadOnly seen As New HashSet(Of Form)
+        Private Shared WithEvents ticker As New Timer With {.Interval = 100, .Enabled = True}
 
         Public Sub New(ParamArray answers As String())
             Me.answers = New Queue(Of String)(answers)
-            ticker.Start()
+            current = Me
         End Sub
 
-        Private Sub Answer(sender As Object, e As EventArgs) Handles ticker.Tick
+        Private Shared Sub Answer(sender As Object, e As EventArgs) Handles ticker.Tick
             For Each box In Application.OpenForms.Cast(Of Form)().ToArray()
                 If box.GetType().Name <> "MessageBoxForm" OrElse Not box.Visible OrElse seen.Contains(box) Then Continue For
                 seen.Add(box)
-                Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-                Dim wanted = If(answers.Count > 0, answers.Dequeue(), "OK")
+                Dim wanted = "OK"
+                If current IsNot Nothing Then
+                    current.Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                    If current.answers.Count > 0 Then wanted = current.answers.Dequeue()
+                End If
                 Dim buttons = box.Controls.OfType(Of Button)()
                 Dim button = If(buttons.FirstOrDefault(Function(b) b.Text = wanted), buttons.First())
                 button.PerformClick()
@@ -75,7 +83,7 @@ Public Module Ui
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            ticker.Dispose()
+            current = Nothing
         End Sub
     End Class
 End Module
