@@ -100,7 +100,7 @@ Partial Public Class frmConvertion
 
                 ' Both orders of the same two glyphs are listed, and Unicode gives slots 62 and 63
                 ' one output, so text typed in either order converts alike.
-                ms(62) = "Ou"
+                ms(62) = "ou"
                 ms(63) = "uo"
 
                 ms(64) = "H"
@@ -611,7 +611,7 @@ Partial Public Class frmConvertion
                 ' Chr converts through the ANSI code page of the current culture. The character
                 ' that code 182 gives here and in slot 144 therefore follows the machine's
                 ' regional settings, unlike the literal characters around it.
-                ms(30) = "Â" & Chr(182) : ms(31) = "Â"
+                ms(30) = "Â" & Chr(182) : ms(31) = "Â" & Chr(182)
 
                 ms(32) = "ô" : ms(33) = "õ" : ms(34) = "ö"
                 ms(35) = "÷" : ms(36) = "ø" : ms(37) = "ÿ"
@@ -625,7 +625,7 @@ Partial Public Class frmConvertion
                 ms(48) = "þ" : ms(49) = "ü" : ms(50) = "û"
 
                 ms(51) = "ð¹" : ms(52) = "¦" : ms(53) = "«"
-                ms(54) = ""
+                ms(54) = "ñ±"
                 ms(55) = "ô" : ms(56) = "õ" : ms(57) = "ö"
                 ms(58) = "÷" : ms(59) = "ø" : ms(60) = "ÿ"
                 ms(61) = "ÿ"
@@ -950,7 +950,7 @@ Partial Public Class frmConvertion
                 ms(159) = "Ç"
                 ms(160) = "’"
                 ms(161) = "Ú"
-                ms(162) = "."
+                ms(162) = "æ"
                 ms(163) = "["
                 ms(164) = "]"
                 ms(165) = "!"

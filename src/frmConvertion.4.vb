@@ -89,7 +89,7 @@ Partial Public Class frmConvertion
                 mt(59) = "Pæ"
                 mt(60) = "læ"
                 mt(61) = "læ"
-                mt(62) = "Ou"
+                mt(62) = "ou"
                 mt(63) = "uo"
                 mt(64) = "H"
                 mt(65) = "ç"
@@ -660,9 +660,10 @@ Partial Public Class frmConvertion
                 mt(29) = "ÂÆ"
                 ' Chr with a code above 127 converts through the current culture's ANSI code page.
                 ' The character it yields can therefore vary with system settings, whereas a
-                ' string literal is fixed at compile time. Index 144 depends on the same call.
+                ' string literal is fixed at compile time. Indices 31 and 144 depend on the same
+                ' call.
                 mt(30) = "Â" & Chr(182)
-                mt(31) = "Â"
+                mt(31) = "Â" & Chr(182)
                 mt(32) = "ô"
                 mt(33) = "õ"
                 mt(34) = "ö"
@@ -685,7 +686,7 @@ Partial Public Class frmConvertion
                 mt(51) = "ð¹"
                 mt(52) = "¦"
                 mt(53) = "«"
-                mt(54) = ""
+                mt(54) = "ñ±"
                 mt(55) = "ô"
                 mt(56) = "õ"
                 mt(57) = "ö"
@@ -1029,8 +1030,8 @@ Partial Public Class frmConvertion
                 mt(192) = "Æ"
                 mt(193) = "µ"
                 mt(194) = "Ò"
-            ' This branch matches AL at most indices. The differences include 62, 80–81, 82–91
-            ' (ASCII digits here rather than the ñ–ú sequence), 154, 162 and 193.
+            ' This branch matches AL at most indices. The differences include 80–81, 82–91
+            ' (ASCII digits here rather than the ñ–ú sequence), 154 and 193.
             Case "GAK"
                 mt(0) = "GAK"
                 mt(1) = "EuN"
@@ -1194,7 +1195,7 @@ Partial Public Class frmConvertion
                 mt(159) = "Ç"
                 mt(160) = "’"
                 mt(161) = "Ú"
-                mt(162) = "."
+                mt(162) = "æ"
                 mt(163) = "["
                 mt(164) = "]"
                 mt(165) = "!"

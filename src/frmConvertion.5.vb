@@ -93,15 +93,14 @@ Partial Public Class frmConvertion
         ' dropped.
         On Error Resume Next
 
-        ' This pre-pass rewrites txtsrc itself, not a copy. Running the conversion again on the
-        ' same text applies these 380 replacements a second time to text that has already been
-        ' changed.
+        ' This pre-pass rewrites the copy in txtTarget, so txtsrc keeps the text as typed and
+        ' converting it again starts from the same text.
+        txtTarget.Text = txtsrc.Text
         If cFrom.Text <> "Unicode" Then
             For xx = 1 To 380
-                txtsrc.Text = txtsrc.Text.Replace(ps(xx), pt(xx))
+                txtTarget.Text = txtTarget.Text.Replace(ps(xx), pt(xx))
             Next
         End If
-        txtTarget.Text = txtsrc.Text
         ' Legacy fonts put the short-i sign before the consonant. Entries 1-38 move it after the
         ' consonant by way of the marker "Բ". For AnmolLipi, "ik" becomes "kԲ" and then "k"
         ' followed by ms(139).
@@ -154,10 +153,10 @@ Partial Public Class frmConvertion
             Next
         End If
         If cTo.Text = "Unicode" Then
-            ' For Unicode output, an addak that directly follows the u or uu vowel sign is
-            ' dropped.
-            txtTarget.Text = txtTarget.Text.Replace("ੁੱ", "ੁ")
-            txtTarget.Text = txtTarget.Text.Replace("ੂੱ", "ੂ")
+            ' For Unicode output, an addak that directly precedes the u or uu vowel sign is
+            ' moved after it, the order that Unicode text keeps.
+            txtTarget.Text = txtTarget.Text.Replace("ੱੁ", "ੁੱ")
+            txtTarget.Text = txtTarget.Text.Replace("ੱੂ", "ੂੱ")
         End If
         txtTarget.Refresh()
         txtTarget.Visible = True

@@ -440,15 +440,12 @@ Partial Public Class frmConvertion
                 ps(4) = "???"
                 ps(5) = "???"
                 ps(6) = "??"
-                ' In a Visual Basic string literal, "" stands for one quote character. """""" is
-                ' therefore a string of two quote characters, not three, so slots 7 and 8 here are
-                ' one character shorter than the three-character runs in the same slots of other
-                ' cases.
-                ps(7) = """"""
-                ps(8) = """"""
-                ' """" is a single quote character. This slot holds a one-character string where
-                ' other cases hold a two-character run.
-                ps(9) = """"
+                ' In a Visual Basic string literal, "" stands for one quote character. """""""" is
+                ' therefore a run of three quote characters and """""" a run of two, as in the
+                ' same slots of other cases.
+                ps(7) = """"""""
+                ps(8) = """"""""
+                ps(9) = """"""
                 ps(10) = "[[["
                 ps(11) = "[[["
                 ps(12) = "[["
@@ -1235,9 +1232,9 @@ Partial Public Class frmConvertion
                 ps(4) = "???"
                 ps(5) = "???"
                 ps(6) = "??"
-                ps(7) = """"""
-                ps(8) = """"""
-                ps(9) = """"
+                ps(7) = """"""""
+                ps(8) = """"""""
+                ps(9) = """"""
                 ps(10) = "[[["
                 ps(11) = "[[["
                 ps(12) = "[["

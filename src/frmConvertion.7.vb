@@ -705,7 +705,7 @@ Partial Public Class frmConvertion
                 pt(252) = "œ¨~"
                 pt(253) = "œ¨z"
                 pt(254) = "œ¨"
-                pt(255) = """A"
+                pt(255) = "˜""A"
                 pt(256) = "˜[~"
                 pt(257) = "˜{~"
                 pt(258) = "˜[z"

@@ -47,18 +47,31 @@ Public Class ConversionTests
     End Sub
 
     <Test>
-    Public Sub UnicodeOutputDropsTheAddakAfterUAndUu()
+    Public Sub UnicodeOutputKeepsTheAddakAfterUAndUu()
         Using New Dialogs()
-            Assert.That(Convert("pu`q sU`q", "AnmolLipi", "Unicode"), [Is].EqualTo("ਪੁਤ ਸੂਤ"))
+            Assert.That(Convert("pu`q sU`q", "AnmolLipi", "Unicode"), [Is].EqualTo("ਪੁੱਤ ਸੂੱਤ"))
             Assert.That(Convert("p`kw", "AnmolLipi", "Unicode"), [Is].EqualTo("ਪੱਕਾ"))
         End Using
     End Sub
 
     <Test>
-    Public Sub LegacySourceIsCleanedInTheSourceBoxItself()
+    Public Sub LegacySourceIsCleanedInACopyAndTheSourceBoxKeepsItsText()
         Using New Dialogs()
             Assert.That(Convert("pMMjwb", "AnmolLipi", "Unicode"), [Is].EqualTo("ਪੰਜਾਬ"))
         End Using
-        Assert.That(Boxes(MainWindow())(0).Text, [Is].EqualTo("pMjwb"))
+        Assert.That(Boxes(MainWindow())(0).Text, [Is].EqualTo("pMMjwb"))
+    End Sub
+
+    <Test>
+    Public Sub EachFontsTablesKeepEveryLetterOfTheirSequences()
+        Using New Dialogs()
+            ' ਲੂ is ñ± in Satluj, and there ÇÂ is ਇ: a bare Â is no ਏ
+            Assert.That(Convert("ਲੂਣ", "Unicode", "Satluj"), [Is].EqualTo("ñ±ä"))
+            Assert.That(Convert("ÇÂ", "Satluj", "Unicode"), [Is].EqualTo("ਇ"))
+            ' GuruGranthLipi's pre-pass moves ˜ before "A and keeps it
+            Assert.That(Convert("e""˜A", "GuruGranthLipi", "Unicode"), [Is].EqualTo("ਕ੍ਨੌਂ"))
+            ' GurbaniAkhar's nukta is æ, so its full stop stays a full stop
+            Assert.That(Convert("kr.", "GurbaniAkhar", "Unicode"), [Is].EqualTo("ਕਰ."))
+        End Using
     End Sub
 End Class
