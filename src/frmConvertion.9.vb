@@ -108,6 +108,8 @@ Partial Public Class frmConvertion
                 dr = dsURDU.Tables("URDU").Select("F1 = '" & arrTarget(iPos).Replace("'", "''") & "'")
                 If dr.Length >= 1 Then
                     w2 = w2.Replace(" " & arrTarget(iPos) & " ", " " & dr.GetValue(0)(2) & " ")
+                    ' A copy right after another shares its space with it: a second pass takes it.
+                    w2 = w2.Replace(" " & arrTarget(iPos) & " ", " " & dr.GetValue(0)(2) & " ")
                     w1 = w1 & " " & arrTarget(iPos) & " "
                 End If
             Next
@@ -181,12 +183,12 @@ Partial Public Class frmConvertion
             w2 = w2.Replace("ੱ", "ّ")
 
             ' Punjabi Vovels
-            w2 = w2.Replace("ਅ", "ع")
             w2 = w2.Replace("ਅ", "ا")
-            w2 = w2.Replace("ੳ", "ع")
+            w2 = w2.Replace("ਅ", "ع")
             w2 = w2.Replace("ੳ", "ا")
-            w2 = w2.Replace("ੲ", "ع")
+            w2 = w2.Replace("ੳ", "ع")
             w2 = w2.Replace("ੲ", "ا")
+            w2 = w2.Replace("ੲ", "ع")
 
 
             ' Punjabi Consanants
@@ -195,14 +197,14 @@ Partial Public Class frmConvertion
             w2 = w2.Replace("ਸ਼", "ش")
             w2 = w2.Replace("ਸ਼", "ش")
             w2 = w2.Replace("ਸ", "س")
-            w2 = w2.Replace("ਹ", "ح")
             w2 = w2.Replace("ਹ", "ہ")
+            w2 = w2.Replace("ਹ", "ح")
             w2 = w2.Replace("ੜ੍ਹ", "ڑھ")
             w2 = w2.Replace("੍ਹ", "ہ")
             w2 = w2.Replace("੍ਹੂ", "ہُو")
 
-            w2 = w2.Replace("ਕ", "ق")
             w2 = w2.Replace("ਕ", "ک")
+            w2 = w2.Replace("ਕ", "ق")
             w2 = w2.Replace("ਖ਼", "خ")
             w2 = w2.Replace("ਖ਼", "خ")
             w2 = w2.Replace("ਖ", "کھ")
@@ -230,8 +232,8 @@ Partial Public Class frmConvertion
             w2 = w2.Replace("ਢ", "ڈھ")
             w2 = w2.Replace("ਣ", "نھ")
 
-            w2 = w2.Replace("ਤ", "ط")
             w2 = w2.Replace("ਤ", "ت")
+            w2 = w2.Replace("ਤ", "ط")
             w2 = w2.Replace("੍ਤ", "ت")
             w2 = w2.Replace("ਥ", "تھ")
 
@@ -253,7 +255,7 @@ Partial Public Class frmConvertion
 
             w2 = w2.Replace("ਮ", "م")
 
-            w2 = w2.Replace("ਯ", "ظ")
+            w2 = w2.Replace("ਯ", "ی")
             w2 = w2.Replace("ਯ", "ژ")
             w2 = w2.Replace("ਯ", "ز")
             w2 = w2.Replace("੍ਯ੍ਯ", "ز")
@@ -270,9 +272,9 @@ Partial Public Class frmConvertion
             w2 = w2.Replace("ੜ", "ڑ")
 
             ' Gurmukhi Vovels
-            w2 = w2.Replace("ਾ", "ا")
             w2 = w2.Replace("ਾਂ ", "اں ")
             w2 = w2.Replace("ਾਂ", "انْ")
+            w2 = w2.Replace("ਾ", "ا")
             w2 = w2.Replace("ਿ", "ِ")
             w2 = w2.Replace("ੀ ", "ی ")
             w2 = w2.Replace("ੀ", "ِی")
@@ -292,8 +294,8 @@ Partial Public Class frmConvertion
             w2 = w2.Replace("ੋ", "وْ")
             w2 = w2.Replace("ੌ", "َوْ")
 
-            w2 = w2.Replace("ੰ", "نّ")
             w2 = w2.Replace("ੰ ", "ں ")
+            w2 = w2.Replace("ੰ", "نّ")
             w2 = w2.Replace("ੰ", "نّ")
             w2 = w2.Replace("ੰ", "نّ")
             w2 = w2.Replace("ੰ", "نّ")

@@ -13,6 +13,23 @@ Public Class ShahmukhiTests
         ' ਪੰਜਾਬ and ਬੋਲੀ are whole words of data001 (letter by letter ਪੰਜਾਬ would be پنّجاب); ਦੀ is not.
         Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  پنجاب  دی  بولی  "))
         Assert.That(Boxes(f)(1).RightToLeft, [Is].EqualTo(RightToLeft.Yes))
+        ' a word of data001 right after itself is taken too
+        Boxes(f)(0).Text = "ਬੋਲੀ ਬੋਲੀ"
+        Using New Dialogs()
+            f.Button2.PerformClick()
+        End Using
+        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  بولی  بولی  "))
+    End Sub
+
+    <Test>
+    Public Sub LettersTakeTheirCommonShahmukhiFormsAndNasalsAtAWordsEndTheNoonGhunna()
+        Dim f = MainWindow()
+        f.cFrom.Text = "Unicode"
+        Boxes(f)(0).Text = "ਹਰ ਕਰ ਤਰ ਯਾਰ ਅਸਮਾਨ ਮਾਂ ਤੂੰ"
+        Using New Dialogs()
+            f.Button2.PerformClick()
+        End Using
+        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  ہر  کر  تر  یار  اسمان  ماں  تُوْں  "))
     End Sub
 
     <Test>
