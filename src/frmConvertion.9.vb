@@ -127,14 +127,14 @@ Partial Public Class frmConvertion
 
             w2 = w2.Replace("ੴ", "ੴ")
             w2 = w2.Replace("ੴ", "ੴ")
-            w2 = w2.Replace(" ਆ", " آ")
-            w2 = w2.Replace("ਆ ", "یا ")
-            w2 = w2.Replace("ਆ", "یا")
-
             w2 = w2.Replace(" ਆਂ ", " آں ")
             w2 = w2.Replace(" ਆਂ", " آنْ")
             w2 = w2.Replace("ਆਂ ", "یاں ")
             w2 = w2.Replace("ਆਂ", "ینْ")
+
+            w2 = w2.Replace(" ਆ", " آ")
+            w2 = w2.Replace("ਆ ", "یا ")
+            w2 = w2.Replace("ਆ", "یا")
 
             w2 = w2.Replace(" ੲਿ ", " اِ ")
             w2 = w2.Replace(" ੲਿ", " اِ")
@@ -192,9 +192,9 @@ Partial Public Class frmConvertion
 
 
             ' Punjabi Consanants
+            w2 = w2.Replace("ਸ਼", "ش")
             w2 = w2.Replace("ਸ਼", "ث")
             w2 = w2.Replace("ਸ਼", "ص")
-            w2 = w2.Replace("ਸ਼", "ش")
             w2 = w2.Replace("ਸ਼", "ش")
             w2 = w2.Replace("ਸ", "س")
             w2 = w2.Replace("ਹ", "ہ")

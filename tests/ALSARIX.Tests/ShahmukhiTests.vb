@@ -25,11 +25,11 @@ Public Class ShahmukhiTests
     Public Sub LettersTakeTheirCommonShahmukhiFormsAndNasalsAtAWordsEndTheNoonGhunna()
         Dim f = MainWindow()
         f.cFrom.Text = "Unicode"
-        Boxes(f)(0).Text = "ਹਰ ਕਰ ਤਰ ਯਾਰ ਅਸਮਾਨ ਮਾਂ ਤੂੰ"
+        Boxes(f)(0).Text = "ਹਰ ਕਰ ਤਰ ਯਾਰ ਅਸਮਾਨ ਸ਼ਰਮ ਮਾਂ ਤੂੰ ਕੁੜੀਆਂ"
         Using New Dialogs()
             f.Button2.PerformClick()
         End Using
-        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  ہر  کر  تر  یار  اسمان  ماں  تُوْں  "))
+        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  ہر  کر  تر  یار  اسمان  شرم  ماں  تُوْں  کُڑِییاں  "))
     End Sub
 
     <Test>
