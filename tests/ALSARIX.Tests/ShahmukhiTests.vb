@@ -1,6 +1,17 @@
 ''' <summary>Job 10: Gurmukhi to Urdu/Shahmukhi.</summary>
 Public Class ShahmukhiTests
 
+    ''' <summary>Puts the Unicode text in the source box and presses the Shahmukhi button.</summary>
+    Private Function Convert(text As String) As String
+        Dim f = MainWindow()
+        f.cFrom.Text = "Unicode"
+        Boxes(f)(0).Text = text
+        Using New Dialogs()
+            f.Button2.PerformClick()
+        End Using
+        Return Boxes(f)(1).Text
+    End Function
+
     <Test>
     Public Sub ConvertsWholeWordsFromTheDataThenLetterByLetter()
         Dim f = MainWindow()
@@ -14,33 +25,17 @@ Public Class ShahmukhiTests
         Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  پنجاب  دی  بولی  "))
         Assert.That(Boxes(f)(1).RightToLeft, [Is].EqualTo(RightToLeft.Yes))
         ' a word of data001 right after itself is taken too
-        Boxes(f)(0).Text = "ਬੋਲੀ ਬੋਲੀ"
-        Using New Dialogs()
-            f.Button2.PerformClick()
-        End Using
-        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  بولی  بولی  "))
+        Assert.That(Convert("ਬੋਲੀ ਬੋਲੀ"), [Is].EqualTo("  بولی  بولی  "))
     End Sub
 
     <Test>
     Public Sub LettersTakeTheirCommonShahmukhiFormsAndNasalsAtAWordsEndTheNoonGhunna()
-        Dim f = MainWindow()
-        f.cFrom.Text = "Unicode"
-        Boxes(f)(0).Text = "ਹਰ ਕਰ ਤਰ ਯਾਰ ਅਸਮਾਨ ਸ਼ਰਮ ਮਾਂ ਤੂੰ ਕੁੜੀਆਂ"
-        Using New Dialogs()
-            f.Button2.PerformClick()
-        End Using
-        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  ہر  کر  تر  یار  اسمان  شرم  ماں  تُوْں  کُڑِییاں  "))
+        Assert.That(Convert("ਹਰ ਕਰ ਤਰ ਯਾਰ ਅਸਮਾਨ ਸ਼ਰਮ ਮਾਂ ਤੂੰ ਕੁੜੀਆਂ"), [Is].EqualTo("  ہر  کر  تر  یار  اسمان  شرم  ماں  تُوْں  کُڑِییاں  "))
     End Sub
 
     <Test>
     Public Sub SplitsDigitsAndPunctuationFromWordsAndPlacesVowelLetters()
-        Dim f = MainWindow()
-        f.cFrom.Text = "Unicode"
         ' ਆ at a word's start, ਇ in its middle and ਆ at its end; a digit and brackets on words
-        Boxes(f)(0).Text = "ਆਇਆ ਘਰ1 (ਦਿਲ)"
-        Using New Dialogs()
-            f.Button2.PerformClick()
-        End Using
-        Assert.That(Boxes(f)(1).Text, [Is].EqualTo("  آئِیا  گھر  1      (  دل  )    "))
+        Assert.That(Convert("ਆਇਆ ਘਰ1 (ਦਿਲ)"), [Is].EqualTo("  آئِیا  گھر  1      (  دل  )    "))
     End Sub
 End Class
