@@ -113,10 +113,10 @@ Partial Public Class frmConvertion
                     w1 = w1 & " " & arrTarget(iPos) & " "
                 End If
             Next
-            w2 = w2.Replace("ਖ਼", "É")
-            w2 = w2.Replace("ਗ਼", "Ê")
-            w2 = w2.Replace("ਜ਼", "Ë")
-            w2 = w2.Replace("ਫ਼", "Ì")
+            w2 = w2.Replace("ਖ਼", "خ")
+            w2 = w2.Replace("ਗ਼", "غ")
+            w2 = w2.Replace("ਜ਼", "ض")
+            w2 = w2.Replace("ਫ਼", "ف")
 
             w2 = w2.Replace(" ", "  ")
 

@@ -31,6 +31,8 @@ Public Class ShahmukhiTests
     <Test>
     Public Sub LettersTakeTheirCommonShahmukhiFormsAndNasalsAtAWordsEndTheNoonGhunna()
         Assert.That(Convert("ਹਰ ਕਰ ਤਰ ਯਾਰ ਅਸਮਾਨ ਸ਼ਰਮ ਮਾਂ ਤੂੰ ਕੁੜੀਆਂ"), [Is].EqualTo("  ہر  کر  تر  یار  اسمان  شرم  ماں  تُوْں  کُڑِییاں  "))
+        ' ਖ਼, ਜ਼, ਗ਼ and ਫ਼, each a consonant with the nukta sign, take their first rules' letters
+        Assert.That(Convert("ਖ਼ਬਰ ਜ਼ਮੀਨ ਗ਼ਮ ਫ਼ਰਕ"), [Is].EqualTo("  خبر  ضمِین  غم  فرک  "))
     End Sub
 
     <Test>
