@@ -1,5 +1,3 @@
-Imports ALSARIX.DB
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmConvertion
     Inherits System.Windows.Forms.Form
