@@ -79,77 +79,77 @@ Partial Public Class frmConvertion
 
     Private Sub FontStart()
 
-        Dim zFs As Single
+        Dim fontSize As Single
 
         ' Val gives 0 for an empty or non-numeric size, and a Font of size 0 is rejected. A font
         ' name not listed below leaves the box's font unchanged.
-        zFs = Val(cFromSZ.Text)
+        fontSize = Val(cFromSZ.Text)
         Select Case cFrom.Text
             Case "AnmolLipi"
-                txtsrc.Font = New Font(cFrom.Text, zFs, FontStyle.Regular)
+                txtsrc.Font = New Font(cFrom.Text, fontSize, FontStyle.Regular)
             Case "Asees"
-                txtsrc.Font = New Font(cFrom.Text, zFs, FontStyle.Regular)
+                txtsrc.Font = New Font(cFrom.Text, fontSize, FontStyle.Regular)
             Case "DRChatrikWeb"
-                txtsrc.Font = New Font(cFrom.Text, zFs, FontStyle.Bold)
+                txtsrc.Font = New Font(cFrom.Text, fontSize, FontStyle.Bold)
             Case "GurbaniAkhar"
-                txtsrc.Font = New Font(cFrom.Text, zFs, FontStyle.Regular)
+                txtsrc.Font = New Font(cFrom.Text, fontSize, FontStyle.Regular)
             Case "GuruGranthLipi"
-                txtsrc.Font = New Font(cFrom.Text, zFs, FontStyle.Regular)
+                txtsrc.Font = New Font(cFrom.Text, fontSize, FontStyle.Regular)
             Case "Satluj"
-                txtsrc.Font = New Font(cFrom.Text, zFs, FontStyle.Regular)
+                txtsrc.Font = New Font(cFrom.Text, fontSize, FontStyle.Regular)
             ' "Unicode" text is shown in the Akaash font, not in a font named Unicode.
             Case "Unicode"
-                txtsrc.Font = New Font("Akaash", zFs, FontStyle.Regular)
+                txtsrc.Font = New Font("Akaash", fontSize, FontStyle.Regular)
         End Select
 
     End Sub
 
     Private Sub FontEnd()
 
-        Dim zFs As Single
+        Dim fontSize As Single
 
-        zFs = Val(cToSZ.Text)
+        fontSize = Val(cToSZ.Text)
         Select Case cTo.Text
             Case "AnmolLipi"
-                txtTarget.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
+                txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
             Case "Asees"
-                txtTarget.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
+                txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
             Case "DRChatrikWeb"
-                txtTarget.Font = New Font(cTo.Text, zFs, FontStyle.Bold)
-                txtTarget1.Font = New Font(cTo.Text, zFs, FontStyle.Bold)
+                txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Bold)
+                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Bold)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
             Case "GurbaniAkhar"
-                txtTarget.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
+                txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
             Case "GuruGranthLipi"
-                txtTarget.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
+                txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
             Case "Satluj"
-                txtTarget.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, zFs, FontStyle.Regular)
+                txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
             Case "Unicode"
-                txtTarget.Font = New Font("Akaash", zFs, FontStyle.Regular)
-                txtTarget1.Font = New Font("Akaash", zFs, FontStyle.Regular)
+                txtTarget.Font = New Font("Akaash", fontSize, FontStyle.Regular)
+                txtTarget1.Font = New Font("Akaash", fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
             ' Only Shahmukhi output runs right to left. Every other case sets RightToLeft back to
             ' No, because the same boxes are reused.
             Case "Urdu/ShahMukhi"
-                txtTarget.Font = New Font("Alvi Nastaleeq v1.0.0", zFs, FontStyle.Regular)
-                txtTarget1.Font = New Font("Alvi Nastaleeq v1.0.0", zFs, FontStyle.Regular)
+                txtTarget.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
+                txtTarget1.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.Yes
                 txtTarget1.RightToLeft = Windows.Forms.RightToLeft.Yes
         End Select

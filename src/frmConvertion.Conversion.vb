@@ -81,7 +81,7 @@ Partial Public Class frmConvertion
     ''' case-sensitive, so "ik" and "iK" are distinct keys.
     ''' </summary>
     Private Sub ReplAll()
-        Dim xx As Integer
+        Dim i As Integer
         ' txtTarget1 shows a placeholder while txtTarget is hidden and rebuilt, and the two swap
         ' back at the end.
         txtTarget1.Text = "Processing . . . ."
@@ -97,24 +97,24 @@ Partial Public Class frmConvertion
         ' converting it again starts from the same text.
         txtTarget.Text = txtsrc.Text
         If cFrom.Text <> "Unicode" Then
-            For xx = 1 To 380
-                txtTarget.Text = txtTarget.Text.Replace(ps(xx), pt(xx))
+            For i = 1 To 380
+                txtTarget.Text = txtTarget.Text.Replace(ps(i), pt(i))
             Next
         End If
         ' Legacy fonts put the short-i sign before the consonant. Entries 1-38 move it after the
         ' consonant by way of the marker "Բ". For AnmolLipi, "ik" becomes "kԲ" and then "k"
         ' followed by ms(139).
         If cTo.Text = "Unicode" Then
-            For xx = 1 To 38
-                txtTarget.Text = txtTarget.Text.Replace(ss(xx), st(xx))
+            For i = 1 To 38
+                txtTarget.Text = txtTarget.Text.Replace(ss(i), st(i))
             Next
             ' "Բ" is only a temporary marker. Any "Բ" already in the input is also turned into
             ' ms(139).
             txtTarget.Text = txtTarget.Text.Replace("Բ", ms(139))
             ' This pass runs in the reverse direction, st to ss, so the sign moves past a
             ' following subjoined form. For AnmolLipi, "iH" becomes "Hi".
-            For xx = 39 To 51
-                txtTarget.Text = txtTarget.Text.Replace(st(xx), ss(xx))
+            For i = 39 To 51
+                txtTarget.Text = txtTarget.Text.Replace(st(i), ss(i))
             Next
         End If
         ' When both sides are Unicode, this block runs after the one above, over the same text.
@@ -123,13 +123,13 @@ Partial Public Class frmConvertion
             ' becomes "ਿ੍ਹ"), then before the consonant. Because the loop runs in descending
             ' order, the higher index is tried first where one key ends another key. For example,
             ' ss(46) "੍ਯ੍ਯਿ" is replaced before ss(45) "੍ਯਿ" can match inside it.
-            For xx = 51 To 39 Step -1
-                txtTarget.Text = txtTarget.Text.Replace(ss(xx), st(xx))
+            For i = 51 To 39 Step -1
+                txtTarget.Text = txtTarget.Text.Replace(ss(i), st(i))
             Next
             ' Together with the loop above, "ਕ੍ਹਿ" becomes "ਕਿ੍ਹ", then "Բਕ੍ਹ", and after the next
             ' line ms(139)+"ਕ੍ਹ".
-            For xx = 38 To 1 Step -1
-                txtTarget.Text = txtTarget.Text.Replace(ss(xx), st(xx))
+            For i = 38 To 1 Step -1
+                txtTarget.Text = txtTarget.Text.Replace(ss(i), st(i))
             Next
             txtTarget.Text = txtTarget.Text.Replace("Բ", ms(139))
 
@@ -137,19 +137,19 @@ Partial Public Class frmConvertion
         ' This mapping goes through md instead of straight from ms to mt. A direct mapping could
         ' produce an mt value equal to a later ms key, and that output would then be rewritten
         ' again. The md values must match neither any ms key nor any mt value for this to hold.
-        For xx = 1 To 194
-            txtTarget.Text = txtTarget.Text.Replace(ms(xx), md(xx))
+        For i = 1 To 194
+            txtTarget.Text = txtTarget.Text.Replace(ms(i), md(i))
         Next
         txtTarget.Refresh()
         ' The second stage turns every intermediate md value into its final mt value.
-        For xx = 1 To 194
-            txtTarget.Text = txtTarget.Text.Replace(md(xx), mt(xx))
+        For i = 1 To 194
+            txtTarget.Text = txtTarget.Text.Replace(md(i), mt(i))
         Next
         If cFrom.Text = "Unicode" Then
             ' This is a second run over the first eleven short-i pairs only. It acts on any
             ' ss(1)..ss(11) sequence still present after the mid mapping.
-            For xx = 1 To 11
-                txtTarget.Text = txtTarget.Text.Replace(ss(xx), st(xx))
+            For i = 1 To 11
+                txtTarget.Text = txtTarget.Text.Replace(ss(i), st(i))
             Next
         End If
         If cTo.Text = "Unicode" Then

@@ -384,14 +384,14 @@ Partial Public Class frmConvertion
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim iSZ As Single
-        iSZ = CSng(Val(cToSZ.Text))
+        Dim fontSize As Single
+        fontSize = CSng(Val(cToSZ.Text))
         tStart = Strings.Left(Now.TimeOfDay.ToString, 8)
         bStart = False
         ShowBusy()
         FontStart()
-        txtTarget.Font = New Font("Alvi Nastaleeq v1.0.0", iSZ, FontStyle.Regular)
-        txtTarget1.Font = New Font("Alvi Nastaleeq v1.0.0", iSZ, FontStyle.Regular)
+        txtTarget.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
+        txtTarget1.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
         txtTarget.RightToLeft = RightToLeft.Yes
         txtTarget1.RightToLeft = RightToLeft.Yes
         ClearMemory()

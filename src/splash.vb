@@ -18,7 +18,7 @@ Public Class splash
         wavPlayer.Dispose()
         Application.Exit()
     End Sub
-    Dim zz As Integer
+    Dim ticks As Integer
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Maximum is 18. A full bar wraps to 9 before the increment, so it cycles 10 to 18 until
@@ -27,12 +27,12 @@ Public Class splash
         pbar.Value += 1
         ' The second tick, about one second in, drops TopMost so other windows can cover the
         ' splash.
-        If zz = 1 Then
+        If ticks = 1 Then
             Me.TopMost = False
         End If
         ' Continue appears only after five ticks and once LoadData has finished. Disabling the
         ' timer makes this run once.
-        If zz >= 5 And w1.IsAlive = False Then
+        If ticks >= 5 And loader.IsAlive = False Then
             pbar.Enabled = False
             pbar.Visible = False
             Me.Timer1.Enabled = False
@@ -44,18 +44,18 @@ Public Class splash
             Me.bContinue.Focus()
         End If
        
-        zz += 1
+        ticks += 1
     End Sub
     ''' <summary>
     ''' A Thread can be started only once, so this form's Load must not run twice.
     ''' </summary>
-    Private w1 As New Thread(AddressOf LoadData)
+    Private loader As New Thread(AddressOf LoadData)
     Private wavPlayer As New System.Media.SoundPlayer()
     Private Sub splash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Cursor = Cursors.WaitCursor
             Me.UseWaitCursor = True
-            w1.Start()
+            loader.Start()
 
 
         Catch ex As Exception
