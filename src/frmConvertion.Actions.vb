@@ -445,7 +445,7 @@ Partial Public Class frmConvertion
             Dim sTempText As String
             Dim sDoneText As String
 
-            Dim arrTest() As String
+            Dim arrWords() As String
             Dim lngStart, lngEnd As Long
 
             sDoneText = ""
@@ -528,9 +528,9 @@ Partial Public Class frmConvertion
             sTempText = sTempText.Replace("  ", " ")
 
 
-            arrTest = sTempText.Split(" "c)
-            lngStart = LBound(arrTest)
-            lngEnd = UBound(arrTest)
+            arrWords = sTempText.Split(" "c)
+            lngStart = LBound(arrWords)
+            lngEnd = UBound(arrWords)
 
 
             sNewText = txtTarget.Text
@@ -540,17 +540,17 @@ Partial Public Class frmConvertion
                 ' sDoneText lists each word already handled, padded with spaces, so a repeated
                 ' word is handled only once. One Replace call already marks every occurrence of
                 ' it.
-                If sDoneText.Contains(" " & arrTest(i) & " ") = True Or arrTest(i).Trim = "" Then
+                If sDoneText.Contains(" " & arrWords(i) & " ") = True Or arrWords(i).Trim = "" Then
                 Else
                     ' A word counts as known when sText contains it with a space on each side.
                     ' Such a word is left unmarked.
-                    If sText.Contains(" " & LTrim(Microsoft.VisualBasic.RTrim(arrTest(i))) & " ") = True Then
+                    If sText.Contains(" " & LTrim(Microsoft.VisualBasic.RTrim(arrWords(i))) & " ") = True Then
                     Else
                         ' Matching " word " with its surrounding spaces wraps only whole-word
                         ' occurrences, not the same letters inside a longer word.
-                        sNewText = sNewText.Replace(" " & LTrim(Microsoft.VisualBasic.RTrim(arrTest(i))) & " ", " <<" & LTrim(Microsoft.VisualBasic.RTrim(arrTest(i))) & ">> ")
+                        sNewText = sNewText.Replace(" " & LTrim(Microsoft.VisualBasic.RTrim(arrWords(i))) & " ", " <<" & LTrim(Microsoft.VisualBasic.RTrim(arrWords(i))) & ">> ")
                     End If
-                    sDoneText = sDoneText & " " & arrTest(i) & " "
+                    sDoneText = sDoneText & " " & arrWords(i) & " "
                 End If
             Next
 
