@@ -112,46 +112,46 @@ Partial Public Class frmConvertion
         Select Case cTo.Text
             Case "AnmolLipi"
                 txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                rtfTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.No
             Case "Asees"
                 txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                rtfTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.No
             Case "DRChatrikWeb"
                 txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Bold)
-                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Bold)
+                rtfTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Bold)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.No
             Case "GurbaniAkhar"
                 txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                rtfTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.No
             Case "GuruGranthLipi"
                 txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                rtfTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.No
             Case "Satluj"
                 txtTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
-                txtTarget1.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
+                rtfTarget.Font = New Font(cTo.Text, fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.No
             Case "Unicode"
                 txtTarget.Font = New Font("Akaash", fontSize, FontStyle.Regular)
-                txtTarget1.Font = New Font("Akaash", fontSize, FontStyle.Regular)
+                rtfTarget.Font = New Font("Akaash", fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.No
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.No
             ' Only Shahmukhi output runs right to left. Every other case sets RightToLeft back to
             ' No, because the same boxes are reused.
             Case "Urdu/ShahMukhi"
                 txtTarget.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
-                txtTarget1.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
+                rtfTarget.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
                 txtTarget.RightToLeft = Windows.Forms.RightToLeft.Yes
-                txtTarget1.RightToLeft = Windows.Forms.RightToLeft.Yes
+                rtfTarget.RightToLeft = Windows.Forms.RightToLeft.Yes
         End Select
 
 
@@ -171,7 +171,7 @@ Partial Public Class frmConvertion
         AnswerID = MsgBox("Empty Target Text Box", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Lotus Type Works")
         If AnswerID.Trim = "6" Then
             txtTarget.Text = ""
-            txtTarget1.Text = ""
+            rtfTarget.Text = ""
         End If
 
         ' This shows the plain box again and hides the coloured copy, so the form returns to its
@@ -179,7 +179,7 @@ Partial Public Class frmConvertion
         txtTarget.Visible = True
         txtTarget.RightToLeft = Windows.Forms.RightToLeft.No
 
-        txtTarget1.Visible = False
+        rtfTarget.Visible = False
 
         FontStart()
 
@@ -258,14 +258,14 @@ Partial Public Class frmConvertion
 
                 ' backup holds the form that actually matched, which may be shorter than the
                 ' selection.
-                rtf1.Text = backup & " :- " & vbCrLf & sText.ToString
+                txtUtilities.Text = backup & " :- " & vbCrLf & sText.ToString
 
                 ' The selection is cleared and the caret is set at position 1 before focus moves
-                ' to rtf1.
-                rtf1.SelectionLength = 0
-                rtf1.SelectionStart = 1
+                ' to txtUtilities.
+                txtUtilities.SelectionLength = 0
+                txtUtilities.SelectionStart = 1
 
-                rtf1.Focus()
+                txtUtilities.Focus()
 
             Case "E2P"
 
@@ -303,12 +303,12 @@ Partial Public Class frmConvertion
                     End If
                 End While
 
-                rtf1.Text = backup & " :- " & vbCrLf & sText.ToString
+                txtUtilities.Text = backup & " :- " & vbCrLf & sText.ToString
 
-                rtf1.SelectionLength = 0
-                rtf1.SelectionStart = 1
+                txtUtilities.SelectionLength = 0
+                txtUtilities.SelectionStart = 1
 
-                rtf1.Focus()
+                txtUtilities.Focus()
             Case "P2E"
                 While True
                     If cn1.State = ConnectionState.Closed Then cn1.Open()
@@ -341,12 +341,12 @@ Partial Public Class frmConvertion
                 End While
 
                 ' "☬" separates entries and is shown as a blank line.
-                rtf1.Text = backup & " :- " & vbCrLf & sText.Replace("☬", vbCrLf & vbCrLf)
+                txtUtilities.Text = backup & " :- " & vbCrLf & sText.Replace("☬", vbCrLf & vbCrLf)
 
-                rtf1.SelectionLength = 0
-                rtf1.SelectionStart = 1
+                txtUtilities.SelectionLength = 0
+                txtUtilities.SelectionStart = 1
 
-                rtf1.Focus()
+                txtUtilities.Focus()
 
             ' Unlike the other lookups, here a missing row ends the search at once. Only a row
             ' whose column b is empty leads to a shorter retry.
@@ -396,12 +396,12 @@ Partial Public Class frmConvertion
                     End If
                 End While
 
-                rtf1.Text = backup & " :- " & vbCrLf & sText.Replace("☬", vbCrLf & vbCrLf)
+                txtUtilities.Text = backup & " :- " & vbCrLf & sText.Replace("☬", vbCrLf & vbCrLf)
 
-                rtf1.SelectionLength = 0
-                rtf1.SelectionStart = 1
+                txtUtilities.SelectionLength = 0
+                txtUtilities.SelectionStart = 1
 
-                rtf1.Focus()
+                txtUtilities.Focus()
 
         End Select
 
@@ -427,7 +427,7 @@ Partial Public Class frmConvertion
 
         ' Once the coloured copy exists or RTF is chosen, txtTarget no longer matches what is
         ' shown, so the check would act on the wrong box.
-        If chkRTF.Checked = True Or txtTarget1.Visible = True Then
+        If chkRTF.Checked = True Or rtfTarget.Visible = True Then
             MsgBox("Spell Check is not applicable to rtf Texbox, reset and Try again")
             Exit Sub
         End If
@@ -587,10 +587,10 @@ Partial Public Class frmConvertion
     ''' </summary>
     Private Sub SetTargetBox()
 
-        txtTarget.Text = txtTarget1.Text
+        txtTarget.Text = rtfTarget.Text
         txtTarget.Visible = True
 
-        txtTarget1.Visible = False
+        rtfTarget.Visible = False
 
     End Sub
 
@@ -632,7 +632,7 @@ Partial Public Class frmConvertion
 
             ' txtTarget is a plain TextBox and cannot hold colour, so the marked text is copied
             ' into the RichTextBox and coloured there.
-            txtTarget1.Text = txtTarget.Text
+            rtfTarget.Text = txtTarget.Text
 
             Dim lngStart As Integer = 0
             Dim lngEnd As Integer = 0
@@ -644,43 +644,43 @@ Partial Public Class frmConvertion
             While lngPos > 0
                 ' Find returns -1 once no "<<" is left, which ends the loop. Each pass strips one
                 ' "<<word>>" marker and colours the bare word red.
-                lngPos = txtTarget1.Find("<<", lngStart, txtTarget1.TextLength, RichTextBoxFinds.NoHighlight)
+                lngPos = rtfTarget.Find("<<", lngStart, rtfTarget.TextLength, RichTextBoxFinds.NoHighlight)
                 If lngPos <= 0 Then
                     Exit While
                 Else
                     lngStart = lngPos
-                    lngPos = txtTarget1.Find(">>", lngStart, txtTarget1.TextLength, RichTextBoxFinds.NoHighlight)
+                    lngPos = rtfTarget.Find(">>", lngStart, rtfTarget.TextLength, RichTextBoxFinds.NoHighlight)
                     lngEnd = lngPos
-                    txtTarget1.SelectionStart = lngStart
+                    rtfTarget.SelectionStart = lngStart
                     ' The span runs from "<<" through the end of ">>". With "<<abc>>" at 10, ">>"
                     ' is found at 15, so the length is 15 - 10 + 2 = 7.
-                    txtTarget1.SelectionLength = lngEnd - lngStart + 2
-                    rtfText = txtTarget1.SelectedText
+                    rtfTarget.SelectionLength = lngEnd - lngStart + 2
+                    rtfText = rtfTarget.SelectedText
                     rtfText = rtfText.Replace("<<", "")
                     rtfText = rtfText.Replace(">>", "")
-                    txtTarget1.SelectionStart = lngStart
-                    txtTarget1.SelectionLength = lngEnd - lngStart + 2
+                    rtfTarget.SelectionStart = lngStart
+                    rtfTarget.SelectionLength = lngEnd - lngStart + 2
                     ' Writing the bare word back makes the text 4 characters shorter. Every
                     ' position after this point moves left by 4, so later positions are found
                     ' again by Find rather than carried over.
-                    txtTarget1.SelectedText = rtfText
-                    txtTarget1.SelectionStart = lngStart
+                    rtfTarget.SelectedText = rtfText
+                    rtfTarget.SelectionStart = lngStart
                     ' The bare word now starts at lngStart, and its length is lngEnd - lngStart -
                     ' 2. In the example that is 15 - 10 - 2 = 3 characters ("abc").
-                    txtTarget1.SelectionLength = lngEnd - lngStart - 2
-                    txtTarget1.SelectionColor = Color.Red
+                    rtfTarget.SelectionLength = lngEnd - lngStart - 2
+                    rtfTarget.SelectionColor = Color.Red
                     ' This moves the search start just past the coloured word (10 + 3 = 13), so
                     ' the next Find begins after it.
                     lngStart = lngStart + (lngEnd - lngStart - 2)
                 End If
             End While
 
-            txtTarget1.Refresh()
+            rtfTarget.Refresh()
 
             ' Copying the whole rich box places the red formatting on the clipboard, so it
             ' survives when pasted into a word processor.
-            txtTarget1.SelectAll()
-            txtTarget1.Copy()
+            rtfTarget.SelectAll()
+            rtfTarget.Copy()
 
 
         Catch ex As Exception

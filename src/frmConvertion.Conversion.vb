@@ -82,10 +82,10 @@ Partial Public Class frmConvertion
     ''' </summary>
     Private Sub ReplAll()
         Dim i As Integer
-        ' txtTarget1 shows a placeholder while txtTarget is hidden and rebuilt, and the two swap
+        ' rtfTarget shows a placeholder while txtTarget is hidden and rebuilt, and the two swap
         ' back at the end.
-        txtTarget1.Text = "Processing . . . ."
-        txtTarget1.Visible = True
+        rtfTarget.Text = "Processing . . . ."
+        rtfTarget.Visible = True
         txtTarget.Visible = False
         txtTarget.Text = ""
         ' From here, any failing statement is skipped and the loop continues. A table entry that
@@ -160,7 +160,7 @@ Partial Public Class frmConvertion
         End If
         txtTarget.Refresh()
         txtTarget.Visible = True
-        txtTarget1.Visible = False
+        rtfTarget.Visible = False
         FontEnd()
     End Sub
     ''' <summary>

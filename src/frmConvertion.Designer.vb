@@ -15,7 +15,7 @@ Partial Class frmConvertion
         Me.chkRTF = New System.Windows.Forms.CheckBox
         Me.Button1 = New System.Windows.Forms.Button
         Me.GB11 = New System.Windows.Forms.GroupBox
-        Me.rtf1 = New System.Windows.Forms.TextBox
+        Me.txtUtilities = New System.Windows.Forms.TextBox
         Me.L5 = New System.Windows.Forms.LinkLabel
         Me.L4 = New System.Windows.Forms.LinkLabel
         Me.L3 = New System.Windows.Forms.LinkLabel
@@ -119,7 +119,7 @@ Partial Class frmConvertion
         '
         'GB11
         '
-        Me.GB11.Controls.Add(Me.rtf1)
+        Me.GB11.Controls.Add(Me.txtUtilities)
         Me.GB11.Controls.Add(Me.L5)
         Me.GB11.Controls.Add(Me.L4)
         Me.GB11.Controls.Add(Me.L3)
@@ -134,18 +134,18 @@ Partial Class frmConvertion
         Me.GB11.TabStop = False
         Me.GB11.Text = "Utilities"
         '
-        'rtf1
+        'txtUtilities
         '
-        Me.rtf1.BackColor = System.Drawing.Color.White
-        Me.rtf1.Font = New System.Drawing.Font("Calibri", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rtf1.Location = New System.Drawing.Point(7, 134)
-        Me.rtf1.MaxLength = 3600
-        Me.rtf1.Multiline = True
-        Me.rtf1.Name = "rtf1"
-        Me.rtf1.ReadOnly = True
-        Me.rtf1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.rtf1.Size = New System.Drawing.Size(184, 193)
-        Me.rtf1.TabIndex = 14
+        Me.txtUtilities.BackColor = System.Drawing.Color.White
+        Me.txtUtilities.Font = New System.Drawing.Font("Calibri", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtUtilities.Location = New System.Drawing.Point(7, 134)
+        Me.txtUtilities.MaxLength = 3600
+        Me.txtUtilities.Multiline = True
+        Me.txtUtilities.Name = "txtUtilities"
+        Me.txtUtilities.ReadOnly = True
+        Me.txtUtilities.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtUtilities.Size = New System.Drawing.Size(184, 193)
+        Me.txtUtilities.TabIndex = 14
         '
         'L5
         '

@@ -391,9 +391,9 @@ Partial Public Class frmConvertion
         ShowBusy()
         FontStart()
         txtTarget.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
-        txtTarget1.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
+        rtfTarget.Font = New Font("Alvi Nastaleeq v1.0.0", fontSize, FontStyle.Regular)
         txtTarget.RightToLeft = RightToLeft.Yes
-        txtTarget1.RightToLeft = RightToLeft.Yes
+        rtfTarget.RightToLeft = RightToLeft.Yes
         ClearMemory()
 
         UrduConvtion()

@@ -52,27 +52,27 @@ Partial Public Class frmConvertion
             txtsrc.Font = New Font("Arial", 14)
             txtsrc.ScrollBars = ScrollBars.Vertical
             txtsrc.TabIndex = 0
-            txtTarget1.Visible = False
+            rtfTarget.Visible = False
             Me.Controls.Add(txtsrc)
             txtTarget.Multiline = True
             txtTarget.Font = New Font("Arial", 14)
             txtTarget.ScrollBars = ScrollBars.Vertical
             txtTarget.TabIndex = 0
 
-            txtTarget1.Font = New Font("Arial", 14)
-            txtTarget1.ScrollBars = RichTextBoxScrollBars.Vertical
-            txtTarget1.Visible = False
+            rtfTarget.Font = New Font("Arial", 14)
+            rtfTarget.ScrollBars = RichTextBoxScrollBars.Vertical
+            rtfTarget.Visible = False
             ' Each box is capped at 180000 characters.
             txtsrc.MaxLength = 180000
             txtTarget.MaxLength = 180000
-            txtTarget1.MaxLength = 180000
+            rtfTarget.MaxLength = 180000
             txtTarget.ContextMenuStrip = xMenu
             ' These tab indexes replace the ones set earlier.
             txtsrc.TabIndex = 15
             txtTarget.TabIndex = 16
-            txtTarget1.TabIndex = 17
+            rtfTarget.TabIndex = 17
             Me.Controls.Add(txtTarget)
-            Me.Controls.Add(txtTarget1)
+            Me.Controls.Add(rtfTarget)
             Setcontrols()
             cFromSZ.Text = 14
             cToSZ.Text = 14
@@ -123,10 +123,10 @@ Partial Public Class frmConvertion
 
         ' The hidden rich box sits exactly over the target box, so either can be shown in the same
         ' place.
-        txtTarget1.Top = txtsrc.Top + txtsrc.Height + 3
-        txtTarget1.Left = txtsrc.Left
-        txtTarget1.Height = txtsrc.Height
-        txtTarget1.Width = txtsrc.Width
+        rtfTarget.Top = txtsrc.Top + txtsrc.Height + 3
+        rtfTarget.Left = txtsrc.Left
+        rtfTarget.Height = txtsrc.Height
+        rtfTarget.Width = txtsrc.Width
     End Sub
     Private Sub ShowBusy()
         Me.UseWaitCursor = True

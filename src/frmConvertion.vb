@@ -25,7 +25,7 @@ Partial Public Class frmConvertion
     ''' </summary>
     Private WithEvents txtsrc As New TextBox
     Private WithEvents txtTarget As New TextBox
-    Private txtTarget1 As New RichTextBox
+    Private rtfTarget As New RichTextBox
 
     ''' <summary>
     ''' Fields created with New, such as rtfCopy and txtsrc, already exist when this body runs; the
@@ -61,7 +61,7 @@ Partial Public Class frmConvertion
     ''' <summary>
     ''' This is a plain TextBox, not a RichTextBox, so rich-text members are not available on it.
     ''' </summary>
-    Friend WithEvents rtf1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUtilities As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents chkRTF As System.Windows.Forms.CheckBox
     Friend WithEvents xMenu As System.Windows.Forms.ContextMenuStrip

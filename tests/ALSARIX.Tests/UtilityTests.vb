@@ -44,49 +44,49 @@ Public Class UtilityTests
     Public Sub ThesaurusListsTheSynonymsOfTheSelectedWord()
         Dim f = Target("ਠੰਢਾ ਪਾਣੀ ਪੀਓ", "ਪਾਣੀ")
         f.ThesaurusesToolStripMenuItem.PerformClick()
-        Assert.That(f.rtf1.Text, [Is].EqualTo("ਪਾਣੀ :- " & vbCrLf & "ਪਾਣੀ" & vbCrLf & "ਜਲ" & vbCrLf & "ਨੀਰ" & vbCrLf))
+        Assert.That(f.txtUtilities.Text, [Is].EqualTo("ਪਾਣੀ :- " & vbCrLf & "ਪਾਣੀ" & vbCrLf & "ਜਲ" & vbCrLf & "ਨੀਰ" & vbCrLf))
     End Sub
 
     <Test>
     Public Sub EnglishToPunjabiShowsTheMeaningOfTheSelectedWord()
         Dim f = Target("a good book", "good")
         f.EnglishToPunjabiToolStripMenuItem.PerformClick()
-        Assert.That(f.rtf1.Text, [Is].EqualTo("good :- " & vbCrLf & "ਚੰਗਾ, ਵਧੀਆ" & vbCrLf & "ਵਿਸ਼ੇਸ਼ਣ"))
+        Assert.That(f.txtUtilities.Text, [Is].EqualTo("good :- " & vbCrLf & "ਚੰਗਾ, ਵਧੀਆ" & vbCrLf & "ਵਿਸ਼ੇਸ਼ਣ"))
     End Sub
 
     <Test>
     Public Sub PunjabiToEnglishShowsTheMeaningOfTheSelectedWord()
         Dim f = Target("ਮੇਰਾ ਘਰ", "ਘਰ")
         f.PunjabiToEnglishToolStripMenuItem.PerformClick()
-        Assert.That(f.rtf1.Text, [Is].EqualTo("ਘਰ :- " & vbCrLf & "house, home"))
+        Assert.That(f.txtUtilities.Text, [Is].EqualTo("ਘਰ :- " & vbCrLf & "house, home"))
     End Sub
 
     <Test>
     Public Sub PunjabiDictionaryShowsTheMeaningOrSaysTheWordIsMissing()
         Dim f = Target("ਨਵੀਂ ਕਿਤਾਬ", "ਕਿਤਾਬ")
         f.PunjabiDictionaryToolStripMenuItem.PerformClick()
-        Assert.That(f.rtf1.Text, [Is].EqualTo("ਕਿਤਾਬ :- " & vbCrLf & "ਛਪੇ ਹੋਏ ਪੰਨਿਆਂ ਦੀ ਜਿਲਦ"))
+        Assert.That(f.txtUtilities.Text, [Is].EqualTo("ਕਿਤਾਬ :- " & vbCrLf & "ਛਪੇ ਹੋਏ ਪੰਨਿਆਂ ਦੀ ਜਿਲਦ"))
         Target("ਨਵੀਂ ਕਿਤਾਬ", "ਨਵੀਂ")
         Using d As New Dialogs()
             f.PunjabiDictionaryToolStripMenuItem.PerformClick()
             Assert.That(d.Messages, [Is].EqualTo({"ਇਹ ਸ਼ਬਦ ਉਪਲਬਧ ਨਹੀ ਹੈ।"}))
         End Using
-        Assert.That(f.rtf1.Text, Does.StartWith("ਕਿਤਾਬ :- "))
+        Assert.That(f.txtUtilities.Text, Does.StartWith("ਕਿਤਾਬ :- "))
     End Sub
 
     <Test>
     Public Sub LookupsRetryShorterFormsThenSayNotAvailable()
         Dim f = Target("ਘਰੋਂ", "ਘਰੋਂ")
         f.ThesaurusesToolStripMenuItem.PerformClick()
-        Assert.That(f.rtf1.Text, Does.StartWith("ਘਰ :- " & vbCrLf & "ਘਰ" & vbCrLf & "ਮਕਾਨ"))
+        Assert.That(f.txtUtilities.Text, Does.StartWith("ਘਰ :- " & vbCrLf & "ਘਰ" & vbCrLf & "ਮਕਾਨ"))
         ' each shorter English form is upper-cased and coded again
         Target("books", "books")
         f.EnglishToPunjabiToolStripMenuItem.PerformClick()
-        Assert.That(f.rtf1.Text, [Is].EqualTo("book :- " & vbCrLf & "ਕਿਤਾਬ, ਪੁਸਤਕ" & vbCrLf & "ਨਾਂਵ"))
+        Assert.That(f.txtUtilities.Text, [Is].EqualTo("book :- " & vbCrLf & "ਕਿਤਾਬ, ਪੁਸਤਕ" & vbCrLf & "ਨਾਂਵ"))
         ' the dictionary retries shorter only where the row found has no meaning
         Target("ਕਿਤਾਬੀ", "ਕਿਤਾਬੀ")
         f.PunjabiDictionaryToolStripMenuItem.PerformClick()
-        Assert.That(f.rtf1.Text, [Is].EqualTo("ਕਿਤਾਬ :- " & vbCrLf & "ਛਪੇ ਹੋਏ ਪੰਨਿਆਂ ਦੀ ਜਿਲਦ"))
+        Assert.That(f.txtUtilities.Text, [Is].EqualTo("ਕਿਤਾਬ :- " & vbCrLf & "ਛਪੇ ਹੋਏ ਪੰਨਿਆਂ ਦੀ ਜਿਲਦ"))
         Target("ਸੂਰਜ", "ਸੂਰਜ")
         Using d As New Dialogs()
             f.PunjabiToEnglishToolStripMenuItem.PerformClick()
