@@ -159,17 +159,11 @@ Partial Public Class frmConvertion
 
     Private Sub ResetAll()
 
-        Dim AnswerID As String = ""
-
         chkRTF.Checked = False
 
-        AnswerID = MsgBox("Empty Source Text Box", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Lotus Type Works")
-        ' MsgBox returns MsgBoxResult.Yes, which is 6. Stored in a String, it becomes "6".
-        If AnswerID.Trim = "6" Then txtsrc.Text = ""
+        If MsgBox("Empty Source Text Box", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Lotus Type Works") = MsgBoxResult.Yes Then txtsrc.Text = ""
 
-        AnswerID = ""
-        AnswerID = MsgBox("Empty Target Text Box", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Lotus Type Works")
-        If AnswerID.Trim = "6" Then
+        If MsgBox("Empty Target Text Box", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Lotus Type Works") = MsgBoxResult.Yes Then
             txtTarget.Text = ""
             rtfTarget.Text = ""
         End If
@@ -258,7 +252,7 @@ Partial Public Class frmConvertion
 
                 ' backup holds the form that actually matched, which may be shorter than the
                 ' selection.
-                txtUtilities.Text = backup & " :- " & vbCrLf & sText.ToString
+                txtUtilities.Text = backup & " :- " & vbCrLf & sText
 
                 ' The selection is cleared and the caret is set at position 1 before focus moves
                 ' to txtUtilities.
@@ -303,7 +297,7 @@ Partial Public Class frmConvertion
                     End If
                 End While
 
-                txtUtilities.Text = backup & " :- " & vbCrLf & sText.ToString
+                txtUtilities.Text = backup & " :- " & vbCrLf & sText
 
                 txtUtilities.SelectionLength = 0
                 txtUtilities.SelectionStart = 1

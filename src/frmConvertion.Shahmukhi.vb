@@ -385,7 +385,7 @@ Partial Public Class frmConvertion
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim fontSize As Single
-        fontSize = CSng(Val(cToSZ.Text))
+        fontSize = Val(cToSZ.Text)
         tStart = Strings.Left(Now.TimeOfDay.ToString, 8)
         bStart = False
         ShowBusy()

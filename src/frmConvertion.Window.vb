@@ -9,8 +9,7 @@ Partial Public Class frmConvertion
     End Sub
 
     Private Sub txtTarget_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTarget.KeyDown
-        ' Key code 65 is the A key, so this handles Ctrl+A.
-        If e.KeyCode = 65 Then
+        If e.KeyCode = Keys.A Then
             Dim ctrlIsPressed As Boolean = (ModifierKeys And Keys.Control) = Keys.Control
             If ctrlIsPressed Then
                 txtTarget.SelectAll()
@@ -18,7 +17,7 @@ Partial Public Class frmConvertion
         End If
     End Sub
     Private Sub txtsrc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtsrc.KeyDown
-        If e.KeyCode = 65 Then
+        If e.KeyCode = Keys.A Then
             Dim ctrlIsPressed As Boolean = (ModifierKeys And Keys.Control) = Keys.Control
             If ctrlIsPressed Then
                 txtsrc.SelectAll()
