@@ -2,15 +2,15 @@
 Partial Public Class frmConvertion
     Inherits System.Windows.Forms.Form
 
-    'Engllish - Punjabi
+    'Font tables: a slot holds the same letter in every font
     Dim ms(270) As String, mt(270) As String, md(270) As String
-    'ms - Source, mt - Target, md - Description
+    'ms - Source, mt - Target, md - Mid, a code point between the two passes
 
-    'Punjabi - English
+    'Pre-pass of a legacy source font
     Dim ps(405) As String, pt(405) As String
     'ps - Source, pt - Target
 
-    'Sanskrit - Shahmukhi
+    'Short-i (sihari) order
     Dim ss(90) As String, st(90) As String
 
     Dim tStart As String, tEnd As String
