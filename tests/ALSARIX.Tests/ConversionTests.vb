@@ -1,4 +1,4 @@
-''' <summary>Job 2: font conversion, through the Start button of the main window.</summary>
+''' <summary>Font conversion, through the Start button of the main window.</summary>
 Public Class ConversionTests
 
     ''' <summary>Puts the text in the source box, chooses the fonts and presses Start.</summary>

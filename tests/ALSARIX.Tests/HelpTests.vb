@@ -1,4 +1,4 @@
-''' <summary>Job 11: help.</summary>
+''' <summary>Help.</summary>
 Public Class HelpTests
 
     <Test>

@@ -1,4 +1,4 @@
-''' <summary>Job 10: Gurmukhi to Urdu/Shahmukhi.</summary>
+''' <summary>Gurmukhi to Urdu/Shahmukhi.</summary>
 Public Class ShahmukhiTests
 
     ''' <summary>Puts the Unicode text in the source box and presses the Shahmukhi button.</summary>

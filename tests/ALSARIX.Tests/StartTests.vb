@@ -1,4 +1,4 @@
-''' <summary>Job 1: the splash screen loads the data and its Continue button opens the main window.</summary>
+''' <summary>The splash screen loads the data and its Continue button opens the main window.</summary>
 Public Class StartTests
 
     <Test>

@@ -1,4 +1,4 @@
-''' <summary>Jobs 5 to 9: the utilities that act on the target box, from its right-click menu.</summary>
+''' <summary>The utilities that act on the target box, from its right-click menu.</summary>
 Public Class UtilityTests
 
     ''' <summary>Puts the text in the target box and selects the given word in it.</summary>

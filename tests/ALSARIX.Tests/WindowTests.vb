@@ -1,4 +1,4 @@
-''' <summary>Jobs 3, 4 and 13: font and size choice, layout, Reset and Ctrl+A.</summary>
+''' <summary>Font and size choice, layout, Reset and Ctrl+A.</summary>
 Public Class WindowTests
 
     <Test>
@@ -67,7 +67,7 @@ Public Class WindowTests
     End Sub
 End Class
 
-''' <summary>Job 12: Exit. It ends the program's windows, so the runner runs it after all others.</summary>
+''' <summary>Exit. It ends the program's windows, so the runner runs it after all others.</summary>
 <Category("EndsTheProgram")>
 Public Class ExitTests
 
