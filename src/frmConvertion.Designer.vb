@@ -14,14 +14,14 @@ Partial Class frmConvertion
         Me.Button2 = New System.Windows.Forms.Button
         Me.chkRTF = New System.Windows.Forms.CheckBox
         Me.Button1 = New System.Windows.Forms.Button
-        Me.GB11 = New System.Windows.Forms.GroupBox
+        Me.gbUtilities = New System.Windows.Forms.GroupBox
         Me.txtUtilities = New System.Windows.Forms.TextBox
         Me.L5 = New System.Windows.Forms.LinkLabel
         Me.L4 = New System.Windows.Forms.LinkLabel
         Me.L3 = New System.Windows.Forms.LinkLabel
         Me.L2 = New System.Windows.Forms.LinkLabel
         Me.L1 = New System.Windows.Forms.LinkLabel
-        Me.GB1 = New System.Windows.Forms.GroupBox
+        Me.gbFonts = New System.Windows.Forms.GroupBox
         Me.cToSZ = New System.Windows.Forms.ComboBox
         Me.cFromSZ = New System.Windows.Forms.ComboBox
         Me.bReset = New System.Windows.Forms.Button
@@ -39,8 +39,8 @@ Partial Class frmConvertion
         Me.gbHelp = New System.Windows.Forms.GroupBox
         Me.rtfHelp = New System.Windows.Forms.RichTextBox
         Me.pCP.SuspendLayout()
-        Me.GB11.SuspendLayout()
-        Me.GB1.SuspendLayout()
+        Me.gbUtilities.SuspendLayout()
+        Me.gbFonts.SuspendLayout()
         Me.xMenu.SuspendLayout()
         Me.gbHelp.SuspendLayout()
         Me.SuspendLayout()
@@ -54,8 +54,8 @@ Partial Class frmConvertion
         Me.pCP.Controls.Add(Me.Button2)
         Me.pCP.Controls.Add(Me.chkRTF)
         Me.pCP.Controls.Add(Me.Button1)
-        Me.pCP.Controls.Add(Me.GB11)
-        Me.pCP.Controls.Add(Me.GB1)
+        Me.pCP.Controls.Add(Me.gbUtilities)
+        Me.pCP.Controls.Add(Me.gbFonts)
         Me.pCP.Location = New System.Drawing.Point(0, 0)
         Me.pCP.Name = "pCP"
         Me.pCP.Size = New System.Drawing.Size(209, 593)
@@ -117,22 +117,22 @@ Partial Class frmConvertion
         Me.Button1.UseVisualStyleBackColor = True
         Me.Button1.Visible = False
         '
-        'GB11
+        'gbUtilities
         '
-        Me.GB11.Controls.Add(Me.txtUtilities)
-        Me.GB11.Controls.Add(Me.L5)
-        Me.GB11.Controls.Add(Me.L4)
-        Me.GB11.Controls.Add(Me.L3)
-        Me.GB11.Controls.Add(Me.L2)
-        Me.GB11.Controls.Add(Me.L1)
-        Me.GB11.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GB11.ForeColor = System.Drawing.Color.Black
-        Me.GB11.Location = New System.Drawing.Point(6, 217)
-        Me.GB11.Name = "GB11"
-        Me.GB11.Size = New System.Drawing.Size(198, 335)
-        Me.GB11.TabIndex = 11
-        Me.GB11.TabStop = False
-        Me.GB11.Text = "Utilities"
+        Me.gbUtilities.Controls.Add(Me.txtUtilities)
+        Me.gbUtilities.Controls.Add(Me.L5)
+        Me.gbUtilities.Controls.Add(Me.L4)
+        Me.gbUtilities.Controls.Add(Me.L3)
+        Me.gbUtilities.Controls.Add(Me.L2)
+        Me.gbUtilities.Controls.Add(Me.L1)
+        Me.gbUtilities.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gbUtilities.ForeColor = System.Drawing.Color.Black
+        Me.gbUtilities.Location = New System.Drawing.Point(6, 217)
+        Me.gbUtilities.Name = "gbUtilities"
+        Me.gbUtilities.Size = New System.Drawing.Size(198, 335)
+        Me.gbUtilities.TabIndex = 11
+        Me.gbUtilities.TabStop = False
+        Me.gbUtilities.Text = "Utilities"
         '
         'txtUtilities
         '
@@ -220,24 +220,24 @@ Partial Class frmConvertion
         Me.L1.Text = "Punjabi Spell Check"
         Me.L1.VisitedLinkColor = System.Drawing.Color.Black
         '
-        'GB1
+        'gbFonts
         '
-        Me.GB1.Controls.Add(Me.cToSZ)
-        Me.GB1.Controls.Add(Me.cFromSZ)
-        Me.GB1.Controls.Add(Me.bReset)
-        Me.GB1.Controls.Add(Me.Label2)
-        Me.GB1.Controls.Add(Me.Label1)
-        Me.GB1.Controls.Add(Me.cTo)
-        Me.GB1.Controls.Add(Me.cFrom)
-        Me.GB1.Controls.Add(Me.Convertion)
-        Me.GB1.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GB1.ForeColor = System.Drawing.Color.Black
-        Me.GB1.Location = New System.Drawing.Point(4, 8)
-        Me.GB1.Name = "GB1"
-        Me.GB1.Size = New System.Drawing.Size(200, 117)
-        Me.GB1.TabIndex = 2
-        Me.GB1.TabStop = False
-        Me.GB1.Text = "Select Fonts"
+        Me.gbFonts.Controls.Add(Me.cToSZ)
+        Me.gbFonts.Controls.Add(Me.cFromSZ)
+        Me.gbFonts.Controls.Add(Me.bReset)
+        Me.gbFonts.Controls.Add(Me.Label2)
+        Me.gbFonts.Controls.Add(Me.Label1)
+        Me.gbFonts.Controls.Add(Me.cTo)
+        Me.gbFonts.Controls.Add(Me.cFrom)
+        Me.gbFonts.Controls.Add(Me.Convertion)
+        Me.gbFonts.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gbFonts.ForeColor = System.Drawing.Color.Black
+        Me.gbFonts.Location = New System.Drawing.Point(4, 8)
+        Me.gbFonts.Name = "gbFonts"
+        Me.gbFonts.Size = New System.Drawing.Size(200, 117)
+        Me.gbFonts.TabIndex = 2
+        Me.gbFonts.TabStop = False
+        Me.gbFonts.Text = "Select Fonts"
         '
         'cToSZ
         '
@@ -414,22 +414,22 @@ Partial Class frmConvertion
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.pCP.ResumeLayout(False)
         Me.pCP.PerformLayout()
-        Me.GB11.ResumeLayout(False)
-        Me.GB11.PerformLayout()
-        Me.GB1.ResumeLayout(False)
-        Me.GB1.PerformLayout()
+        Me.gbUtilities.ResumeLayout(False)
+        Me.gbUtilities.PerformLayout()
+        Me.gbFonts.ResumeLayout(False)
+        Me.gbFonts.PerformLayout()
         Me.xMenu.ResumeLayout(False)
         Me.gbHelp.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents pCP As System.Windows.Forms.Panel
-    Friend WithEvents GB1 As System.Windows.Forms.GroupBox
+    Friend WithEvents gbFonts As System.Windows.Forms.GroupBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents cTo As System.Windows.Forms.ComboBox
     Friend WithEvents cFrom As System.Windows.Forms.ComboBox
     Friend WithEvents Convertion As System.Windows.Forms.Button
     Friend WithEvents bReset As System.Windows.Forms.Button
-    Friend WithEvents GB11 As System.Windows.Forms.GroupBox
+    Friend WithEvents gbUtilities As System.Windows.Forms.GroupBox
 End Class
